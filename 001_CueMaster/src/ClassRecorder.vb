@@ -121,8 +121,11 @@ Public Class ClassRecorder
             ' Start recording
             AppBuffer.Start(True)
         Else
-            ' stop recording
+            ' stop recording, and let the notification thread finish
             AppBuffer.Stop()
+            Capturing = False
+            NotificationEvent.Set()
+            NotifyThread.Join()
 
             ' Retrieve the final data, and close the WAV file
             RecordCapturedData()
@@ -327,15 +330,15 @@ Public Class ClassRecorder
 
         If NotifyThread Is Nothing Then
 
+            ' create the notification event, before the thread that waits on it
+            NotificationEvent = New System.Threading.AutoResetEvent(False)
+
             ' create the thread
             NotifyThread = New Thread(AddressOf WaitThread)
 
             ' Starts the capturing and thread
             Capturing = True
             NotifyThread.Start()
-
-            ' create the notification event
-            NotificationEvent = New System.Threading.AutoResetEvent(False)
 
         End If
 

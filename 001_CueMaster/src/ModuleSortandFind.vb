@@ -21,7 +21,7 @@ Module ModuleSortandFind
 
             ' Columns are matched by position. The first match stops the search, and -1 means no
             ' row matched.
-            If FindRow.Item(0) = TrackName And FindRow.Item(2) = PlayList And FindRow.Item(7) = 0 Then
+            If FindRow.Item(0) = TrackName And FindRow.Item(2) = PlayList And FindRow.Item(9) = 0 Then
                 foundrow = Count
             End If
 

@@ -188,15 +188,16 @@ Module ModuleXML
         Dim Count1 As Integer
         Dim DataRow As DataRow
 
-        ' The index advances on every row, so a deleted row is expected to stay in Rows, marked
-        ' deleted, until changes are accepted.
+        ' The index advances only past kept rows, so a deleted row leaves Rows and the next row
+        ' takes its index.
         Do While Count1 < XMLDataSet.Tables(0).Rows.Count
 
             DataRow = XMLDataSet.Tables(0).Rows(Count1)
             If DataRow(0) <> CurrentPlayList Then
                 XMLDataSet.Tables(0).Rows(Count1).Delete()
+            Else
+                Count1 += 1
             End If
-            Count1 += 1
         Loop
     End Sub
 

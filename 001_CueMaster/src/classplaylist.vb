@@ -55,7 +55,7 @@ Public Class ClassPlayList
                     AddNewTrack = True
                 Else
                     'REMOVE DELETED TRACKS AND TRACKS NOT IN PLAYLIST
-                    XMLRemoveDeleted(TracksTitleIns, 7)
+                    XMLRemoveDeleted(TracksTitleIns, 9)
                     ' Deleted rows and other playlists' rows must be removed before the name check
                     ' and the row count. Otherwise the order number and the duplicate test would
                     ' count them.
@@ -141,7 +141,7 @@ Public Class ClassPlayList
 
             .PlayListShow = Trim(SelectedItem("PLAYLISTSHOW"))
             'REMOVE DELETED TRACKS AND NON PLAYLIST SPECIFIC TRACKS
-            ModuleXML.XMLRemoveDeleted(TracksDs, 7)
+            ModuleXML.XMLRemoveDeleted(TracksDs, 9)
             ModuleXML.XMLRemoveNonePlaylistTracks(TracksDs, Me.PlayListName)
             'ADD TO DATAVIEW AND SORT
             SortedView.Table = TracksDs.Tables(0)
@@ -208,7 +208,7 @@ Public Class ClassPlayList
     End Sub
 
     ''' <summary>
-    ''' Deleting only sets column 7 to "1", so the row stays in the file and later loads filter it
+    ''' Deleting only sets column 9 to "1", so the row stays in the file and later loads filter it
     ''' out. If the track is not found, the search returns -1 and indexing the row throws.
     ''' </summary>
     Public Sub DeleteTrack(ByVal TrackID As Integer, ByVal Track As String, ByVal Playlist As String)
@@ -221,7 +221,7 @@ Public Class ClassPlayList
         i = XMLFindTrack(TracksDS, Playlist, Track)
 
         'MODIFY THE DELETED FIELD TO 1 (WHICH MEANS DELETED)
-        TracksDS.Tables(0).Rows(i).Item(7) = "1"
+        TracksDS.Tables(0).Rows(i).Item(9) = "1"
 
         'UPDATE XML FILE
         TracksDS.WriteXml(ModuleXML.FilePath & "\Tracks.xml")

@@ -1,0 +1,62 @@
+Public Class FormMain
+    'Main Form - the window the program starts in; each button opens one of the other forms
+
+    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        HouseCD = New CDPlayer
+
+        ' Registered details are the ones FormRegister stores; anything that fails the check runs
+        ' the registration form.
+        Dim regKey As Microsoft.Win32.RegistryKey
+        regKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\WELRAVEX\\LORLANIX")
+        If RegCodeCheck(regKey.GetValue("KeyCode", ""), regKey.GetValue("Password", ""), regKey.GetValue("RegCode", "")) Then
+            DemoMode = False
+        Else
+            ClassForms.RegisterForm = New FormRegister
+            ClassForms.RegisterForm.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub NewPlayListcmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewPlayListcmd.Click
+        ClassForms.AddPlayListForm = New FormAddPlayList
+        ClassForms.AddPlayListForm.ShowDialog()
+    End Sub
+
+    Private Sub SetupPlayListcmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetupPlayListcmd.Click
+        ClassForms.ChoosePlayListForm = New FormChoosePlayList
+        If ClassForms.ChoosePlayListForm.ShowDialog() = DialogResult.OK Then
+            CurrentPlayList = New ClassPlayList
+            CurrentPlayList.PlayListName = ClassForms.ChoosePlayListForm.PlayLists.SelectedItem
+            ClassForms.SetupPlayListForm = New FormSetupPlayList
+            ClassForms.SetupPlayListForm.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub HouseMusiccmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HouseMusiccmd.Click
+        ClassForms.HouseMusicForm = New FormHouseMusic
+        ClassForms.HouseMusicForm.ShowDialog()
+    End Sub
+
+    Private Sub HouseMusicDrivecmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HouseMusicDrivecmd.Click
+        ClassForms.HouseMusicDriveForm = New FormHouseMusicDrive
+        ClassForms.HouseMusicDriveForm.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The same button starts a recording set up in FormRecorder and, while ModuleXML.Record is
+    ''' set, stops and saves it.
+    ''' </summary>
+    Private Sub Recordcmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Recordcmd.Click
+        If ModuleXML.Record Then
+            ModuleXML.Recorded.Record(False)
+            ModuleXML.Record = False
+            Recordcmd.Text = "Record"
+        Else
+            ModuleXML.Recorded = New ClassRecorder
+            If New FormRecorder().ShowDialog() = DialogResult.OK Then
+                ModuleXML.Recorded.Record(True)
+                ModuleXML.Record = True
+                Recordcmd.Text = "Stop Recording"
+            End If
+        End If
+    End Sub
+End Class
