@@ -1,5 +1,7 @@
 Public Class FormMain
-    'Main Form - the window the program starts in; each button opens one of the other forms
+    'Main Form - the window the program starts in; each button opens one of the other forms.
+    'Each form is disposed once closed: a closed form left to the finalizer can take the message
+    'boxes it showed down with it under Mono.
 
     Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         HouseCD = New CDPlayer
@@ -13,12 +15,14 @@ Public Class FormMain
         Else
             ClassForms.RegisterForm = New FormRegister
             ClassForms.RegisterForm.ShowDialog()
+            ClassForms.RegisterForm.Dispose()
         End If
     End Sub
 
     Private Sub NewPlayListcmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewPlayListcmd.Click
         ClassForms.AddPlayListForm = New FormAddPlayList
         ClassForms.AddPlayListForm.ShowDialog()
+        ClassForms.AddPlayListForm.Dispose()
     End Sub
 
     Private Sub SetupPlayListcmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetupPlayListcmd.Click
@@ -28,17 +32,21 @@ Public Class FormMain
             CurrentPlayList.PlayListName = ClassForms.ChoosePlayListForm.PlayLists.SelectedItem
             ClassForms.SetupPlayListForm = New FormSetupPlayList
             ClassForms.SetupPlayListForm.ShowDialog()
+            ClassForms.SetupPlayListForm.Dispose()
         End If
+        ClassForms.ChoosePlayListForm.Dispose()
     End Sub
 
     Private Sub HouseMusiccmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HouseMusiccmd.Click
         ClassForms.HouseMusicForm = New FormHouseMusic
         ClassForms.HouseMusicForm.ShowDialog()
+        ClassForms.HouseMusicForm.Dispose()
     End Sub
 
     Private Sub HouseMusicDrivecmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HouseMusicDrivecmd.Click
         ClassForms.HouseMusicDriveForm = New FormHouseMusicDrive
         ClassForms.HouseMusicDriveForm.ShowDialog()
+        ClassForms.HouseMusicDriveForm.Dispose()
     End Sub
 
     ''' <summary>
@@ -52,11 +60,13 @@ Public Class FormMain
             Recordcmd.Text = "Record"
         Else
             ModuleXML.Recorded = New ClassRecorder
-            If New FormRecorder().ShowDialog() = DialogResult.OK Then
-                ModuleXML.Recorded.Record(True)
-                ModuleXML.Record = True
-                Recordcmd.Text = "Stop Recording"
-            End If
+            Using Recorder As New FormRecorder
+                If Recorder.ShowDialog() = DialogResult.OK Then
+                    ModuleXML.Recorded.Record(True)
+                    ModuleXML.Record = True
+                    Recordcmd.Text = "Stop Recording"
+                End If
+            End Using
         End If
     End Sub
 End Class

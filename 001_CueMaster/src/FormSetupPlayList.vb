@@ -28,6 +28,7 @@ Public Class FormSetupPlayList
         If (FormAddTrack.ShowDialog() = Windows.Forms.DialogResult.Yes) Then
             LoadTracks()
         End If
+        FormAddTrack.Dispose()
     End Sub
 
     ''' <summary>
@@ -162,6 +163,7 @@ Public Class FormSetupPlayList
         End While
 
         FormEditTrack.ShowDialog()
+        FormEditTrack.Dispose()
     End Sub
 
     Private Sub Closecmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Closecmd.Click
