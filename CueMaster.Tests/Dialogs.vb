@@ -46,18 +46,27 @@ Public Class Dialogs
     End Function
 
     ''' <summary>
+    ''' Shows a form as the program does, answers it, and disposes of it as the program does.
+    ''' </summary>
+    Public Shared Function Show(ByVal Dialog As Form, ByVal ParamArray Answers() As Action(Of Form)) As List(Of String)
+        Try
+            Return Run(Sub() Dialog.ShowDialog(), Answers)
+        Finally
+            Dialog.Dispose()
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Starts the main window as the program does, goes on in demo mode and clicks one of its
     ''' buttons; the answers answer the forms that the button shows. Returns what the button showed.
     ''' </summary>
     Public Shared Function FromMain(ByVal Button As Func(Of FormMain, Button), ByVal ParamArray Answers() As Action(Of Form)) As List(Of String)
-        Dim Main As New FormMain
         Dim ClickThenClose As Action(Of Form) =
-            Sub(Dialog)
+            Sub(Main)
                 Button(Main).PerformClick()
-                Dialog.Close()
+                Main.Close()
             End Sub
-        Dim Shown = Run(Sub() Main.ShowDialog(), {Sub(Dialog) CType(Dialog, FormRegister).RunDemocmd.PerformClick(), ClickThenClose}.Concat(Answers).ToArray())
-        Main.Dispose()
+        Dim Shown = Show(New FormMain, {Sub(Dialog) CType(Dialog, FormRegister).RunDemocmd.PerformClick(), ClickThenClose}.Concat(Answers).ToArray())
         Return Shown.Skip(2).ToList()
     End Function
 

@@ -3,7 +3,7 @@ Public Class RegistrationTests
     <Fact>
     Public Sub WrongRegCodeIsRefusedAndRunDemoGoesOn()
         Dim Register As New FormRegister
-        Dim Shown = Dialogs.Run(Sub() Register.ShowDialog(),
+        Dim Shown = Dialogs.Show(Register,
                                 Sub(Dialog)
                                     Register.KeyCode1txt.Text = "1A"
                                     Register.KeyCode2txt.Text = "2B"
@@ -14,7 +14,6 @@ Public Class RegistrationTests
                                     Register.Registercmd.PerformClick()
                                     Register.RunDemocmd.PerformClick()
                                 End Sub)
-        Register.Dispose()
 
         Assert.Equal("Registration Error: The KeyCode entered did not match up with the Password and RegCode, please try again!", Shown(1))
         Assert.Equal(DialogResult.OK, Register.DialogResult)

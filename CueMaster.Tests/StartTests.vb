@@ -3,11 +3,9 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindowOpensInDemoModeAfterRunDemo()
         Dialogs.NewDataFolder()
-        Dim Main As New FormMain
-        Dim Shown = Dialogs.Run(Sub() Main.ShowDialog(),
-                                Sub(Register) CType(Register, FormRegister).RunDemocmd.PerformClick(),
-                                Sub(Window) Window.Close())
-        Main.Dispose()
+        Dim Shown = Dialogs.Show(New FormMain,
+                                 Sub(Register) CType(Register, FormRegister).RunDemocmd.PerformClick(),
+                                 Sub(Main) Main.Close())
 
         Assert.Equal(2, Shown.Count)
         Assert.Equal("CueMaster", Shown(1))
@@ -17,18 +15,21 @@ Public Class StartTests
 
     <Fact>
     Public Sub UnhandledExceptionShowsTheCrashReport()
-        Dim Report As String = Nothing
-        ' The handler ends with Application.Exit, which ends the message loops of its own thread.
-        Dim Crash As New Threading.Thread(
-            Sub() Dialogs.Run(Sub() ModuleLoad.MyHandler(Nothing, New UnhandledExceptionEventArgs(New InvalidOperationException("Cue failed"), False)),
-                              Sub(ErrorForm)
-                                  Report = CType(ErrorForm, FormError).Errortxt.Text
-                                  ErrorForm.Close()
-                              End Sub))
-        Crash.Start()
-        Crash.Join()
+        ' The handler ends with Application.Exit, so it runs in an application domain of its own.
+        Dim Domain As AppDomain = AppDomain.CreateDomain("Crash", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Domain.DoCallBack(AddressOf ShowCrashReport)
+        Dim Report As String = Domain.GetData("Report")
+        AppDomain.Unload(Domain)
 
         Assert.Contains("Error Message: " & vbTab & "Cue failed", Report)
         Assert.Contains("Stack Trace:", Report)
+    End Sub
+
+    Private Shared Sub ShowCrashReport()
+        Dialogs.Run(Sub() ModuleLoad.MyHandler(Nothing, New UnhandledExceptionEventArgs(New InvalidOperationException("Cue failed"), False)),
+                    Sub(ErrorForm)
+                        AppDomain.CurrentDomain.SetData("Report", CType(ErrorForm, FormError).Errortxt.Text)
+                        ErrorForm.Close()
+                    End Sub)
     End Sub
 End Class
