@@ -22,7 +22,7 @@ Public Class HouseMusicTests
     <Fact>
     Public Sub HouseMusicPlaysPausesCuesAndEjects()
         Dim Disc As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        BurnDisc(Disc, 3, 5, 4)
+        BurnDisc(Disc, 5, 5, 4)
         SaveDrive(Disc)
         Dim Seen As New List(Of String)
         Dim Player As CDPlayer = Nothing
@@ -46,13 +46,13 @@ Public Class HouseMusicTests
                 House.Ejectcmd.PerformClick()
             End Sub)
 
-        Assert.Equal({"PAUSE TRACK 1 -00:01 Playing",
-                      "PLAY TRACK 1 -00:01 Paused",
-                      "PLAY TRACK 1 00:03 Paused",
+        Assert.Equal({"PAUSE TRACK 1 -00:03 Playing",
+                      "PLAY TRACK 1 -00:03 Paused",
+                      "PLAY TRACK 1 00:05 Paused",
                       "PLAY TRACK 2 00:05 Stopped",
-                      "PLAY TRACK 1 00:03 Stopped",
-                      "PAUSE TRACK 1 00:03 Playing",
-                      "PLAY TRACK 1 00:03 Stopped"}, Seen)
+                      "PLAY TRACK 1 00:05 Stopped",
+                      "PAUSE TRACK 1 00:05 Playing",
+                      "PLAY TRACK 1 00:05 Stopped"}, Seen)
         Assert.NotSame(Player, ModuleLoad.HouseCD)
         Assert.Equal(Disc, ModuleLoad.HouseCD.CurrentDrive)
     End Sub

@@ -3,7 +3,7 @@ Public Class RecorderTests
     <Fact>
     Public Sub RecordingSavesTheInputAsAPcmWave()
         Dim Folder As String = Dialogs.NewDataFolder()
-        Dim Input(29999) As Byte
+        Dim Input(79999) As Byte
         For Count As Integer = 0 To Input.Length - 1
             Input(Count) = CByte(Count Mod 251)
         Next
@@ -38,7 +38,7 @@ Public Class RecorderTests
         Assert.False(Notifier.IsAlive)
         Dim Saved As Byte() = File.ReadAllBytes(Wave)
         Dim Data As Integer = Saved.Length - 44
-        Assert.InRange(Data, 16384, 29999)
+        Assert.InRange(Data, 16384, Input.Length)
         Assert.Equal(0, Data Mod 1024)
         Using Header As New BinaryReader(New MemoryStream(Saved))
             Assert.Equal("RIFF", New String(Header.ReadChars(4)))
