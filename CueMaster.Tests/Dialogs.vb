@@ -19,11 +19,16 @@ Public Class Dialogs
         Dim Shown As New List(Of String)
         Dim Seen As New HashSet(Of Form)
         Dim Answered As Integer = 0
+        Dim Candidate As Form = Nothing
         Dim Timer As New Timer With {.Interval = 50}
         AddHandler Timer.Tick,
             Sub()
+                ' A form is answered once it has stayed on top for two ticks, so that one still
+                ' loading, which may show a message box of its own, is not answered too soon.
                 Dim Dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(Open) Open.Visible AndAlso Open.Modal AndAlso Open.Enabled)
-                If Dialog IsNot Nothing AndAlso Seen.Add(Dialog) Then
+                Dim Settled As Boolean = Dialog Is Candidate
+                Candidate = Dialog
+                If Settled AndAlso Dialog IsNot Nothing AndAlso Seen.Add(Dialog) Then
                     Dim Text As Reflection.FieldInfo = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     Dim Answer As Action(Of Form) = Reply(DialogResult.Yes)
                     If Text IsNot Nothing Then
