@@ -2,11 +2,16 @@
 
 ''' <summary>
 ''' Runs the program's code on the test's own thread and answers the modal form on top each time a
-''' new one shows: a Windows Forms timer ticks inside their modal loops. Message boxes are recorded as "title: text"
-''' and answered Yes; other forms are recorded by their caption and take the answers in the order
+''' new one shows: a Windows Forms timer ticks inside their modal loops. Message boxes are recorded
+''' as "title: text" and answered Yes; other forms are recorded by their caption and take the answers in the order
 ''' shown, or are cancelled past the last.
 ''' </summary>
 Public Class Dialogs
+
+    ''' <summary>
+    ''' Answers the registration form that the main window shows at start.
+    ''' </summary>
+    Public Shared ReadOnly RunDemo As Action(Of Form) = Sub(Register) CType(Register, FormRegister).RunDemocmd.PerformClick()
 
     Public Shared Function Reply(ByVal Result As DialogResult) As Action(Of Form)
         Return Sub(Dialog) Dialog.DialogResult = Result
@@ -71,7 +76,7 @@ Public Class Dialogs
                 Button(Main).PerformClick()
                 Main.Close()
             End Sub
-        Dim Shown = Show(New FormMain, {Sub(Dialog) CType(Dialog, FormRegister).RunDemocmd.PerformClick(), ClickThenClose}.Concat(Answers).ToArray())
+        Dim Shown = Show(New FormMain, {RunDemo, ClickThenClose}.Concat(Answers).ToArray())
         Return Shown.Skip(2).ToList()
     End Function
 

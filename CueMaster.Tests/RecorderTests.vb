@@ -13,7 +13,7 @@ Public Class RecorderTests
         Dim Captions As New List(Of String)
 
         Dim Shown = Dialogs.Show(New FormMain,
-            Sub(Register) CType(Register, FormRegister).RunDemocmd.PerformClick(),
+            Dialogs.RunDemo,
             Sub(Dialog)
                 Dim Main As FormMain = Dialog
                 Main.Recordcmd.PerformClick()

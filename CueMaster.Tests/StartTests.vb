@@ -4,7 +4,7 @@ Public Class StartTests
     Public Sub MainWindowOpensInDemoModeAfterRunDemo()
         Dialogs.NewDataFolder()
         Dim Shown = Dialogs.Show(New FormMain,
-                                 Sub(Register) CType(Register, FormRegister).RunDemocmd.PerformClick(),
+                                 Dialogs.RunDemo,
                                  Sub(Main) Main.Close())
 
         Assert.Equal(2, Shown.Count)
