@@ -1,4 +1,18 @@
 Public Class HouseMusicTests
+    Implements IDisposable
+
+    ''' <summary>
+    ''' The house-music drive that was saved before each test, put back when it ends.
+    ''' </summary>
+    Private ReadOnly FoundDrive As Object = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\WELRAVEX\\CSMD").GetValue("CurrentDrive")
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If FoundDrive Is Nothing Then
+            Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\WELRAVEX\\CSMD").DeleteValue("CurrentDrive", False)
+        Else
+            SaveDrive(FoundDrive)
+        End If
+    End Sub
 
     ''' <summary>
     ''' An audio CD as Windows shows one: Track01.cda and on, each holding its length in frames.

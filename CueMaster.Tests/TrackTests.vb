@@ -36,19 +36,21 @@ Public Class TrackTests
             Sub(Dialog)
                 Setup.Addcmd.PerformClick()
                 Setup.Addcmd.PerformClick()
+                Setup.Addcmd.PerformClick()
                 Setup.PlayList.SelectedIndex = 1
                 Setup.EditTrackcmd.PerformClick()
-                Setup.PlayList.SelectedIndex = 1
+                Setup.PlayList.SelectedIndex = 2
                 Setup.MoveUpcmd.PerformClick()
                 Listed.Add(Setup.PlayList.Items.Cast(Of String).ToArray())
                 Setup.Savecmd.PerformClick()
-                Setup.PlayList.SelectedIndex = 1
+                Setup.PlayList.SelectedIndex = 0
                 Setup.Deletecmd.PerformClick()
                 Listed.Add(Setup.PlayList.Items.Cast(Of String).ToArray())
                 Setup.Close()
             End Sub,
             AddTrack("Intro", Path.Combine(Folder, "intro.wav")), Cancel,
             AddTrack("Intro", Path.Combine(Folder, "walkout.wav")), Cancel,
+            AddTrack("Bow", Path.Combine(Folder, "bow.wav")), Cancel,
             Sub(Dialog)
                 Dim Edit As FormAddTrack = Dialog
                 Edit.Cuetxt.Text = "Q9"
@@ -58,19 +60,17 @@ Public Class TrackTests
         Assert.Equal({"Setup Playlist", "Add Track", "Filename Error: The Track must have a file associated to it.", "Open",
                       "Track Name Error: You must provide a name for the Track."}, Shown.Take(5))
         Assert.Contains("Track Repetition: You already have a track with the same Track Name, change the Track Name to Add the Track.", Shown)
-        Assert.Equal({"Intro 2", "Intro"}, Listed(0))
-        Assert.Equal({"Intro 2"}, Listed(1))
+        Assert.Equal({"Intro", "Bow", "Intro 2"}, Listed(0))
+        Assert.Equal({"Bow", "Intro 2"}, Listed(1))
 
-        ' What was saved comes back in a new load; the deleted track stays deleted.
+        ' The tracks left close up in the order that was saved; the deleted track stays deleted.
+        Dim Rows As DataRowCollection = ModuleXML.XMLReadTracks().Tables(0).Rows
+        Assert.Equal({"Intro 01 0 1", "Intro 2 02 0 0", "Bow 01 0 0"}, Rows.Cast(Of DataRow).Select(Function(Row) String.Join(" ", Row("TRACKNAME"), Row("ORDER"), Row("INPOINT"), Row("DELETED"))))
         Dim Reloaded As New ClassPlayList With {.PlayListName = "Show"}
         Reloaded.LoadPlayList()
-        Assert.Equal(1, Reloaded.Count)
-        Assert.Equal("Intro 2", Reloaded(0).TrackName)
-        Assert.Equal(Path.Combine(Folder, "walkout.wav"), Reloaded(0).TrackFileName)
-        Assert.Equal("Q9", Reloaded(0).TrackCue)
-        Assert.Equal(1, Reloaded(0).TrackOrder)
-        Dim Deleted As DataRow = ModuleXML.XMLReadTracks().Tables(0).Rows(0)
-        Assert.Equal({"Intro", "0", "1"}, {Deleted("TRACKNAME"), Deleted("INPOINT"), Deleted("DELETED")})
+        Assert.Equal({"Bow", "Intro 2"}, Reloaded.Cast(Of ClassTrack).Select(Function(Track) Track.TrackName))
+        Assert.Equal(Path.Combine(Folder, "walkout.wav"), Reloaded(1).TrackFileName)
+        Assert.Equal("Q9", Reloaded(1).TrackCue)
     End Sub
 
     <Fact>

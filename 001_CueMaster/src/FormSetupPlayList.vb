@@ -79,9 +79,10 @@ Public Class FormSetupPlayList
     End Sub
 
     Private Sub Savecmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Savecmd.Click
-        ' Copy the edited orders into the playlist before saving.
+        ' Copy the edited orders into the playlist before saving, then reload it in play order.
         UpdateTrackOrders()
         CurrentPlayList.SavePlaylist()
+        LoadTracks()
     End Sub
 
     Private Sub MoveDowncmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MoveDowncmd.Click
