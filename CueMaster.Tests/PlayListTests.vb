@@ -62,4 +62,17 @@ Public Class PlayListTests
 
         Assert.Equal("No Playlists: Sorry there are no playlists in the system, please add a playlist", Shown.Last())
     End Sub
+
+    <Fact>
+    Public Sub SortingPlaylistsByNameKeepsEachRowWhole()
+        Dialogs.NewDataFolder()
+        ModuleXML.XMLAddToPlayLists("Gamma", "Show C")
+        ModuleXML.XMLAddToPlayLists("Alpha", "Show A")
+        ModuleXML.XMLAddToPlayLists("Beta", "Show B")
+        Dim PlayLists As DataSet = ModuleXML.XMLReadPlayLists()
+
+        ModuleSortandFind.XMLSort(PlayLists, 0, 3)
+
+        Assert.Equal({"Alpha Show A", "Beta Show B", "Gamma Show C"}, PlayLists.Tables(0).Rows.Cast(Of DataRow).Select(Function(Row) Row(0) & " " & Row(1)))
+    End Sub
 End Class

@@ -2,7 +2,7 @@ Public Class TrackTests
 
     ''' <summary>
     ''' Answers Add Track: saves with no file and with no name first, then with both. The file comes
-    ''' from the file picker, which keeps the name it was given when cancelled.
+    ''' from the file picker, opened on the name it was given.
     ''' </summary>
     Private Shared Function AddTrack(ByVal Name As String, ByVal TrackFile As String) As Action(Of Form)
         Return Sub(Dialog)
@@ -30,7 +30,10 @@ Public Class TrackTests
         ModuleXML.CurrentPlayList = New ClassPlayList With {.PlayListName = "Show"}
         Dim Listed As New List(Of String())
         Dim Setup As New FormSetupPlayList
-        Dim Cancel = Dialogs.Reply(DialogResult.Cancel)
+        Dim Open As Action(Of Form) = Sub(Picker) Picker.AcceptButton.PerformClick()
+        For Each Name As String In {"intro.wav", "walkout.wav", "bow.wav"}
+            File.Create(Path.Combine(Folder, Name)).Dispose()
+        Next
 
         Dim Shown = Dialogs.Show(Setup,
             Sub(Dialog)
@@ -48,11 +51,13 @@ Public Class TrackTests
                 Listed.Add(Setup.PlayList.Items.Cast(Of String).ToArray())
                 Setup.Close()
             End Sub,
-            AddTrack("Intro", Path.Combine(Folder, "intro.wav")), Cancel,
-            AddTrack("Intro", Path.Combine(Folder, "walkout.wav")), Cancel,
-            AddTrack("Bow", Path.Combine(Folder, "bow.wav")), Cancel,
+            AddTrack("Intro", Path.Combine(Folder, "intro.wav")), Open,
+            AddTrack("Intro", Path.Combine(Folder, "walkout.wav")), Open,
+            AddTrack("Bow", Path.Combine(Folder, "bow.wav")), Open,
             Sub(Dialog)
                 Dim Edit As FormAddTrack = Dialog
+                ' Cancelling the file picker keeps the track's file.
+                Edit.OpenFilecmd.PerformClick()
                 Edit.Cuetxt.Text = "Q9"
                 Edit.Savecmd.PerformClick()
             End Sub)

@@ -18,6 +18,7 @@ Public Class CDPlayer
     Public Sub New()
         Dim Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\WELRAVEX\\CSMD")
         CurrentDrive = Key.GetValue("CurrentDrive", "")
+        Key.Close()
     End Sub
 
     Private c_CurrentDrive As String

@@ -101,14 +101,16 @@ Public Class ClassRecorder
     ''' header copies them and the capture buffer is sized from them.
     ''' </summary>
     Public Sub Standby()
-        InitDirectSound()
         ' This is the block align, bytes per sample frame. For example, 2 channels at 16 bits
         ' gives 2 * (16 / 8) = 4; "/" divides as floating point, and CShort rounds the result.
         Dim nAvgBytesPerSec As Short = CShort(InputFormat.Channels * (InputFormat.BitsPerSample / 8))
         InputFormat.BlockAlign = nAvgBytesPerSec
         ' For example, 4 bytes * 44100 Hz gives 176400 bytes per second.
         InputFormat.AverageBytesPerSecond = InputFormat.BlockAlign * InputFormat.SamplesPerSecond
+        ' The device is opened after CreateSoundFile, which ends a recording still in progress with
+        ' the buffer sizes that InitDirectSound resets.
         CreateSoundFile()
+        InitDirectSound()
         CreateCaptureBuffer()
     End Sub
 
@@ -117,6 +119,7 @@ Public Class ClassRecorder
     ''' patched, so the patched sizes include that final data.
     ''' </summary>
     Public Sub Record(ByVal Start As Boolean)
+        Recording = Start
         If Start Then
             ' Start recording
             AppBuffer.Start(True)
@@ -209,7 +212,7 @@ Public Class ClassRecorder
         Try
 
             ' open the file
-            WaveFile = New FileStream(NewFileName, FileMode.OpenOrCreate)
+            WaveFile = New FileStream(NewFileName, FileMode.Create)
             Writer = New BinaryWriter(WaveFile)
 
             ' Set arrays with the Wave ID, FMT, and DATA
@@ -265,6 +268,8 @@ Public Class ClassRecorder
             Writer.Write(Data)		' "data"		
             ' This is offset 40, patched on stop with SampleCount.
             Writer.Write(HeaderInt) 'This CAN'T be the real size, so write 0
+            ' The new file holds no samples yet, whatever an earlier recording counted.
+            SampleCount = 0
 
         Catch e As Exception
             MsgBox("Please make sure the file you are trying to record to is not open or in use by another application", 16, "File Error")
@@ -328,13 +333,15 @@ Public Class ClassRecorder
             Throw New System.NullReferenceException()
         End If
 
-        If NotifyThread Is Nothing Then
+        ' A thread that ended with an earlier recording is started again for this one.
+        If NotifyThread Is Nothing OrElse Not NotifyThread.IsAlive Then
 
             ' create the notification event, before the thread that waits on it
             NotificationEvent = New System.Threading.AutoResetEvent(False)
 
-            ' create the thread
-            NotifyThread = New Thread(AddressOf WaitThread)
+            ' create the thread, in the background so that a recording left running does not keep
+            ' the program from closing
+            NotifyThread = New Thread(AddressOf WaitThread) With {.IsBackground = True}
 
             ' Starts the capturing and thread
             Capturing = True

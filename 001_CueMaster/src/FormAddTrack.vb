@@ -11,8 +11,8 @@ Partial Public Class FormAddTrack
     End Sub
 
 	Private Sub OpenFilecmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFilecmd.Click
-		OpenFileDialog.ShowDialog()
 		' Cancelling the picker keeps the previous file name.
+		If OpenFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 		NewTrack.TrackFileName = OpenFileDialog.FileName
 		Tracktxt.Text = NewTrack.TrackFileName
 	End Sub

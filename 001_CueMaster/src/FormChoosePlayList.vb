@@ -17,7 +17,7 @@ Public Class FormChoosePlayList
         ' alphabetically.
         DV1.Sort = "PLAYLISTNAME"
 
-        For XLoop1 = 0 To DV1.Table.Rows.Count - 1
+        For XLoop1 = 0 To DV1.Count - 1
             PlayLists.Items.Add(DV1(XLoop1)("PLAYLISTNAME"))
 
 

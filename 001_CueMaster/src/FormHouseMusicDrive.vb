@@ -52,8 +52,9 @@ Public Class FormHouseMusicDrive
                 If Selected = MsgBoxResult.Yes Then
                     ' The drive is saved to the registry, playback stopped, then switched;
                     ' reloading the list moves the "(SELECTED)" marker.
-                    Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\WELRAVEX\\CSMD", True)
+                    Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\WELRAVEX\\CSMD")
                     key.SetValue("CurrentDrive", DriveText)
+                    key.Close()
                     HouseCD.StopPlay()
                     HouseCD.CurrentDrive = DriveText
                     FormHouseMusicDrive_Load(sender, e)

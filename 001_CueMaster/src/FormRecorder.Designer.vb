@@ -127,7 +127,7 @@ Partial Class FormRecorder
         Me.InputFormatlst.Font = New System.Drawing.Font("Arial Rounded MT Bold", 15.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.InputFormatlst.ForeColor = System.Drawing.Color.Lime
         Me.InputFormatlst.ItemHeight = 23
-        Me.InputFormatlst.Items.AddRange(New Object() {"48000 Hz, 16-bit, Stereo", "48000 Hz, 8-bit, Stereo", "48000 Hz, 16-bit, Mono", "48000 Hz, 8-bit, Mono", "41000 Hz, 16-bit, Stereo", "41000 Hz, 8-bit, Stereo", "41000 Hz, 16-bit, Mono", "41000 Hz, 8-bit, Mono", "22050 Hz, 16-bit, Stereo", "22050 Hz, 8-bit, Stereo", "22050 Hz, 16-bit, Mono", "22050 Hz, 8-bit, Mono", "11025 Hz, 16-bit, Stereo", "11025 Hz, 8-bit, Stereo", "11025 Hz, 16-bit, Mono", "11025 Hz, 8-bit, Mono", "8000 Hz, 16-bit, Stereo", "8000 Hz, 8-bit, Stereo", "8000 Hz, 16-bit, Mono", "8000 Hz, 8-bit, Mono"})
+        Me.InputFormatlst.Items.AddRange(New Object() {"48000 Hz, 16-bit, Stereo", "48000 Hz, 8-bit, Stereo", "48000 Hz, 16-bit, Mono", "48000 Hz, 8-bit, Mono", "44100 Hz, 16-bit, Stereo", "44100 Hz, 8-bit, Stereo", "44100 Hz, 16-bit, Mono", "44100 Hz, 8-bit, Mono", "22050 Hz, 16-bit, Stereo", "22050 Hz, 8-bit, Stereo", "22050 Hz, 16-bit, Mono", "22050 Hz, 8-bit, Mono", "11025 Hz, 16-bit, Stereo", "11025 Hz, 8-bit, Stereo", "11025 Hz, 16-bit, Mono", "11025 Hz, 8-bit, Mono", "8000 Hz, 16-bit, Stereo", "8000 Hz, 8-bit, Stereo", "8000 Hz, 16-bit, Mono", "8000 Hz, 8-bit, Mono"})
         Me.InputFormatlst.Location = New System.Drawing.Point(184, 104)
         Me.InputFormatlst.Name = "InputFormatlst"
         Me.InputFormatlst.Size = New System.Drawing.Size(288, 92)

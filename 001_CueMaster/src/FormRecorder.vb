@@ -49,26 +49,26 @@ Public Class FormRecorder
 
             Case 4
 
-                ModuleXML.Recorded.SamplesPerSecond = 41000
+                ModuleXML.Recorded.SamplesPerSecond = 44100
                 ModuleXML.Recorded.BitsPerSample = 16
                 ModuleXML.Recorded.Channels = 2
 
             Case 5
 
-                ModuleXML.Recorded.SamplesPerSecond = 41000
+                ModuleXML.Recorded.SamplesPerSecond = 44100
                 ModuleXML.Recorded.BitsPerSample = 8
                 ModuleXML.Recorded.Channels = 2
 
             Case 6
 
-                ModuleXML.Recorded.SamplesPerSecond = 41000
+                ModuleXML.Recorded.SamplesPerSecond = 44100
                 ModuleXML.Recorded.BitsPerSample = 16
                 ModuleXML.Recorded.Channels = 1
 
 
             Case 7
 
-                ModuleXML.Recorded.SamplesPerSecond = 41000
+                ModuleXML.Recorded.SamplesPerSecond = 44100
                 ModuleXML.Recorded.BitsPerSample = 8
                 ModuleXML.Recorded.Channels = 1
 
@@ -177,10 +177,8 @@ Public Class FormRecorder
         With SaveFileDialog
             .DefaultExt = ".wav"
             .Filter = "Wave Files|*.wav|All Files|*.*"
-            ' The dialog result is not checked. On cancel, FileName keeps its previous value, and
-            ' that value still replaces the text box contents.
-            .ShowDialog()
-            Filenametxt.Text = .FileName
+            ' On cancel the text box keeps the name it held.
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then Filenametxt.Text = .FileName
         End With
     End Sub
 

@@ -66,13 +66,19 @@ Module ModuleSortandFind
         ' Works in place on table 0 of the passed set; nothing is written to disk here.
         DataTable = XMLDataSet.Tables(0)
 
+        ' An insertion sort of whole rows: each row is held, the rows before it that sort after it
+        ' move down one, and the held row goes into the gap.
         For Count1 = 1 To DataTable.Rows.Count - 1
             TextField = DataTable.Rows(Count1)(SortColumn)
+            Dim HeldRow As Object() = DataTable.Rows(Count1).ItemArray
             For Count2 = Count1 To 1 Step (-1)
                 If (TextField < DataTable.Rows(Count2 - 1)(SortColumn)) = True Then
-                    DataTable.Rows(Count2)(SortColumn) = DataTable.Rows(Count2 - 1)(SortColumn)
+                    DataTable.Rows(Count2).ItemArray = DataTable.Rows(Count2 - 1).ItemArray
+                Else
+                    Exit For
                 End If
             Next
+            DataTable.Rows(Count2).ItemArray = HeldRow
         Next
 
         DataTable = Nothing

@@ -150,7 +150,7 @@ Public Class ClassPlayList
 
             ' Reading through SortedView returns the rows in ORDER sequence rather than file
             ' sequence.
-            For i = 0 To SortedView.Table.Rows.Count - 1
+            For i = 0 To SortedView.Count - 1
                 Track = New ClassTrack
                 With Track
                     .PageNumber = SortedView.Item(i).Item("PAGE")
