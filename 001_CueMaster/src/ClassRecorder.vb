@@ -138,7 +138,7 @@ Public Class ClassRecorder
             Writer.Seek(4, SeekOrigin.Begin)
             ' RIFF size is the data bytes plus the 36 header bytes that follow this field, so the
             ' whole file is 8 bytes larger than this value.
-            Writer.Write(CInt(SampleCount + 36))
+            Writer.Write(SampleCount + 36)
 
             ' Jump to postion 40 in the file, and write the number of samples
             '   in the file        
@@ -167,9 +167,6 @@ Public Class ClassRecorder
     Private Sub CreateCaptureBuffer()
         ' Create the capture buffer
         Dim captureDesc As New CaptureBufferDescription()
-
-        If AppNotify Is Nothing Then AppNotify = Nothing
-        If AppBuffer Is Nothing Then AppBuffer = Nothing
 
         ' Setup the notification positions
         If 1024 > (InputFormat.AverageBytesPerSecond / 8) Then
@@ -272,7 +269,7 @@ Public Class ClassRecorder
             SampleCount = 0
 
         Catch e As Exception
-            MsgBox("Please make sure the file you are trying to record to is not open or in use by another application", 16, "File Error")
+            MsgBox("Please make sure the file you are trying to record to is not open or in use by another application", MsgBoxStyle.Critical, "File Error")
         End Try
 
     End Sub
@@ -350,7 +347,7 @@ Public Class ClassRecorder
         End If
 
         ' Setup the notification positions
-        For i As Integer = 0 To CInt(NumberRecordNotifications - 1)
+        For i As Integer = 0 To NumberRecordNotifications - 1
             ' Each event fires on the last byte of a chunk. With 22048-byte chunks the offsets are
             ' 22047, 44095, and so on.
             PositionNotify(i).Offset = (NotifySize * i) + NotifySize - 1

@@ -5,7 +5,6 @@ Public Class FormChoosePlayList
         'This function allows the program to load up the playlists
         Dim DV1 As New DataView
         Dim DS As DataSet
-        Dim DR As DataRow
         Dim XLoop1 As Integer
 
         DS = XMLReadPlayLists()

@@ -39,13 +39,12 @@ Public Class FormSetupPlayList
     Private Tracks(,) As String = New String(0, 0) {}
     Sub LoadTracks()
         Dim i As Integer
-        Dim Track As New ClassTrack
+        Dim Track As ClassTrack
 
         CurrentPlayList.LoadPlayList()
         Tracks = New String(CurrentPlayList.Count, 2) {}
 
         For i = 0 To (CurrentPlayList.Count - 1)
-            Track = New ClassTrack()
             Track = CurrentPlayList(i)
             Tracks(i, 0) = Track.TrackName
             Tracks(i, 1) = CStr(Track.TrackOrder)

@@ -182,7 +182,6 @@ Public Class ClassPlayList
         Dim TracksDs As DataSet = XMLReadTracks()
         Dim i As Integer
         For i = 0 To Me.PlayListTracks - 1
-            Track = New ClassTrack
             Track = Me.Track(i)
             With Track
                 ii = XMLFindTrack(TracksDs, Me.PlayListName, .TrackName)

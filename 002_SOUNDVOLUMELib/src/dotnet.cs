@@ -31,7 +31,7 @@ namespace SOUNDVOLUMELib
             Guid guid = new Guid(new byte[] { 10, 78, 218, 26, 90, 149, 109, 73, 164, 4, 172, 200, 92, 135, 201, 228 });
 
             m_ConnectionPointContainer.FindConnectionPoint(ref guid, out pCP);
-            m_ConnectionPoint = (UCOMIConnectionPoint)pCP;
+            m_ConnectionPoint = pCP;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
