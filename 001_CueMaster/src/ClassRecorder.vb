@@ -103,8 +103,8 @@ Public Class ClassRecorder
     Public Sub Standby()
         ' This is the block align, bytes per sample frame. For example, 2 channels at 16 bits
         ' gives 2 * (16 / 8) = 4; "/" divides as floating point, and CShort rounds the result.
-        Dim nAvgBytesPerSec As Short = CShort(InputFormat.Channels * (InputFormat.BitsPerSample / 8))
-        InputFormat.BlockAlign = nAvgBytesPerSec
+        Dim nBlockAlign As Short = CShort(InputFormat.Channels * (InputFormat.BitsPerSample / 8))
+        InputFormat.BlockAlign = nBlockAlign
         ' For example, 4 bytes * 44100 Hz gives 176400 bytes per second.
         InputFormat.AverageBytesPerSecond = InputFormat.BlockAlign * InputFormat.SamplesPerSecond
         ' The device is opened after CreateSoundFile, which ends a recording still in progress with
@@ -204,7 +204,7 @@ Public Class ClassRecorder
         Dim HeaderInt As Integer
         Dim Hdrlen As Integer
         Dim FormatType As Short
-        Dim Tracks As Short
+        Dim BlockAlign As Short
 
         Try
 
@@ -234,20 +234,20 @@ Public Class ClassRecorder
             FormatType = 1
             Hdrlen = 16
             HeaderInt = 0
-            Tracks = 0
+            BlockAlign = 0
 
-            ' Compute the Tracks
+            ' Compute the block align
             If (InputFormat.BitsPerSample = 8) And (InputFormat.Channels = 1) Then
                 ' If 8 bits per sample, and ONE channel only		
-                Tracks = 1
+                BlockAlign = 1
             ElseIf ((InputFormat.BitsPerSample = 8) And (InputFormat.Channels = 2)) _
                     Or ((InputFormat.BitsPerSample = 16) And (InputFormat.Channels = 1)) Then
                 '     8 bits per sample, and TWO channels of data
                 '     OR:  16 bits per sample, and ONE channel only	
-                Tracks = 2
+                BlockAlign = 2
             ElseIf ((InputFormat.BitsPerSample = 16) And (InputFormat.Channels = 2)) Then
                 ' 16 bits per sample, and TWO tracks		
-                Tracks = 4
+                BlockAlign = 4
             End If
 
             ' All of the header has been initialized, so write it out		
@@ -260,7 +260,7 @@ Public Class ClassRecorder
             Writer.Write(InputFormat.Channels) 'Number of channels									
             Writer.Write(InputFormat.SamplesPerSecond) ' Sample Rate							
             Writer.Write(InputFormat.AverageBytesPerSecond )  'SampleRate * Channels * (SampleSize / 8)
-            Writer.Write(Tracks)		' Bytes per Sample * Channels			
+            Writer.Write(BlockAlign)		' Bytes per Sample * Channels			
             Writer.Write(InputFormat.BitsPerSample) '	Sample Size in bits			  
             Writer.Write(Data)		' "data"		
             ' This is offset 40, patched on stop with SampleCount.

@@ -21,21 +21,21 @@ Public Class FormAddPlayList
 
     Private Sub Savecmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Savecmd.Click
 
-        Dim TrackObject As New ClassPlayList
-        With TrackObject
+        Dim NewPlayList As New ClassPlayList
+        With NewPlayList
             .PlayListName = PlayListNametxt.Text
             .PlayListShow = PlayListShowtxt.Text
         End With
 
         ' Only an exactly empty name is rejected; a name of spaces passes.
-        If TrackObject.PlayListName = "" Then
+        If NewPlayList.PlayListName = "" Then
 
             MsgBox("Please enter a name for your Play List", MsgBoxStyle.Critical, "Play List Name Error")
 
         Else
 
             ' A False result is reported to the user as a duplicate name.
-            If TrackObject.CreateNewPlayList Then
+            If NewPlayList.CreateNewPlayList Then
 
                 MsgBox("You New Play List has been created", MsgBoxStyle.OkOnly, "Play List created")
                 ' Success also closes the dialog with Cancel, the same result as the Cancel
@@ -49,6 +49,6 @@ Public Class FormAddPlayList
             End If
 
         End If
-        TrackObject = Nothing
+        NewPlayList = Nothing
     End Sub
 End Class

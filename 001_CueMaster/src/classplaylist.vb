@@ -40,7 +40,7 @@ Public Class ClassPlayList
     ''' track was written to XML and added.
     ''' </summary>
     Public Function AddNewTrack(ByVal NewTrack As CueMaster.ClassTrack) As Boolean
-        Dim TracksTitleIns As DataSet = XMLReadTracks()
+        Dim TracksDs As DataSet = XMLReadTracks()
         AddNewTrack = False
         ' The check is less than 99, so a playlist can hold at most 99 tracks, which fits a
         ' two-digit order value.
@@ -55,30 +55,30 @@ Public Class ClassPlayList
                     AddNewTrack = True
                 Else
                     'REMOVE DELETED TRACKS AND TRACKS NOT IN PLAYLIST
-                    XMLRemoveDeleted(TracksTitleIns, 9)
+                    XMLRemoveDeleted(TracksDs, 9)
                     ' Deleted rows and other playlists' rows must be removed before the name check
                     ' and the row count. Otherwise the order number and the duplicate test would
                     ' count them.
-                    XMLRemoveNonePlaylistTracks(TracksTitleIns, Me.PlayListName)
+                    XMLRemoveNonePlaylistTracks(TracksDs, Me.PlayListName)
 
-                    If XMLFind(TracksTitleIns, 0, .TrackName) <> -1 Then
+                    If XMLFind(TracksDs, 0, .TrackName) <> -1 Then
                         MsgBox("You already have a track with the same Track Name, change the Track Name to Add the Track.", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Track Repetition")
                         AddNewTrack = True
                     Else
                         'RECORD NUMBER OF ROWS (TRACKS IN PLAYLIST) TO KNOW WHICH ORDER TO RECORD
-                        Dim m_strComplete As String
-                        Dim m_intRowCount As Integer = TracksTitleIns.Tables(0).Rows.Count + 1
+                        Dim OrderText As String
+                        Dim NewOrder As Integer = TracksDs.Tables(0).Rows.Count + 1
 
                         ' Pads the order to two digits: 4 existing rows gives "05", 11 gives "12".
                         ' Compared as text, an unpadded "5" would sort after "12".
-                        If m_intRowCount <= 9 Then
-                            m_strComplete = "0" & m_intRowCount
+                        If NewOrder <= 9 Then
+                            OrderText = "0" & NewOrder
                         Else
-                            m_strComplete = m_intRowCount
+                            OrderText = NewOrder
                         End If
 
                         ' The row is written to the file before the track joins the list.
-                        XMLAddToTracks(.TrackName, .TrackFileName, Me.PlayListName, .TrackLevel, .TrackCue, .PageNumber, m_strComplete, .InPoint, .OutPoint)
+                        XMLAddToTracks(.TrackName, .TrackFileName, Me.PlayListName, .TrackLevel, .TrackCue, .PageNumber, OrderText, .InPoint, .OutPoint)
                         AddTrack(NewTrack)
                     End If
                 End If

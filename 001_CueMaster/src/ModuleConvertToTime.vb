@@ -1,4 +1,4 @@
-Module ModuleConvretToTime
+Module ModuleConvertToTime
     Public Function ConvertToTime(ByVal Seconds As Integer)
         Dim Mins As Integer
         Dim Secs As Integer
